@@ -1,0 +1,218 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class pentoMIMO54
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(pentoMIMO54))
+        Me.commandFull2 = New System.Windows.Forms.PictureBox()
+        Me.commandFULL = New System.Windows.Forms.PictureBox()
+        Me.inLibrary = New System.Windows.Forms.PictureBox()
+        Me.Canvas = New System.Windows.Forms.PictureBox()
+        Me.commandDELETE = New System.Windows.Forms.Button()
+        Me.commandDOWN = New System.Windows.Forms.Button()
+        Me.commandUP = New System.Windows.Forms.Button()
+        Me.commandLEFT = New System.Windows.Forms.Button()
+        Me.commandRIGHT = New System.Windows.Forms.Button()
+        Me.commandENTER = New System.Windows.Forms.Button()
+        Me.pentoMIMO_symbol = New System.Windows.Forms.PictureBox()
+        Me.ButtonEXIT = New System.Windows.Forms.Button()
+        Me.ButtonNEW = New System.Windows.Forms.Button()
+        CType(Me.commandFull2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.commandFULL, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.inLibrary, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Canvas, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.pentoMIMO_symbol, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'commandFull2
+        '
+        Me.commandFull2.Image = My.Resources.Resources.fullscreen2
+        Me.commandFull2.Location = New System.Drawing.Point(54, 348)
+        Me.commandFull2.Name = "commandFull2"
+        Me.commandFull2.Size = New System.Drawing.Size(50, 50)
+        Me.commandFull2.TabIndex = 93
+        Me.commandFull2.TabStop = False
+        '
+        'commandFULL
+        '
+        Me.commandFULL.Image = My.Resources.Resources.fullscreen
+        Me.commandFULL.Location = New System.Drawing.Point(4, 348)
+        Me.commandFULL.Name = "commandFULL"
+        Me.commandFULL.Size = New System.Drawing.Size(50, 50)
+        Me.commandFULL.TabIndex = 92
+        Me.commandFULL.TabStop = False
+        '
+        'inLibrary
+        '
+        Me.inLibrary.Image = My.Resources.Resources.pentoMIMO_library
+        Me.inLibrary.Location = New System.Drawing.Point(53, 457)
+        Me.inLibrary.Name = "inLibrary"
+        Me.inLibrary.Size = New System.Drawing.Size(390, 50)
+        Me.inLibrary.TabIndex = 91
+        Me.inLibrary.TabStop = False
+        '
+        'Canvas
+        '
+        Me.Canvas.Image = My.Resources.Resources.topPage54
+        Me.Canvas.Location = New System.Drawing.Point(108, 1)
+        Me.Canvas.Name = "Canvas"
+        Me.Canvas.Size = New System.Drawing.Size(450, 450)
+        Me.Canvas.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.Canvas.TabIndex = 90
+        Me.Canvas.TabStop = False
+        '
+        'commandDELETE
+        '
+        Me.commandDELETE.Location = New System.Drawing.Point(53, 293)
+        Me.commandDELETE.Name = "commandDELETE"
+        Me.commandDELETE.Size = New System.Drawing.Size(50, 50)
+        Me.commandDELETE.TabIndex = 89
+        Me.commandDELETE.TabStop = False
+        Me.commandDELETE.Text = "Delete"
+        Me.commandDELETE.UseVisualStyleBackColor = True
+        '
+        'commandDOWN
+        '
+        Me.commandDOWN.Location = New System.Drawing.Point(53, 192)
+        Me.commandDOWN.Name = "commandDOWN"
+        Me.commandDOWN.Size = New System.Drawing.Size(50, 50)
+        Me.commandDOWN.TabIndex = 88
+        Me.commandDOWN.TabStop = False
+        Me.commandDOWN.Text = "↓" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(Next)"
+        Me.commandDOWN.UseVisualStyleBackColor = True
+        '
+        'commandUP
+        '
+        Me.commandUP.Location = New System.Drawing.Point(3, 193)
+        Me.commandUP.Name = "commandUP"
+        Me.commandUP.Size = New System.Drawing.Size(50, 50)
+        Me.commandUP.TabIndex = 87
+        Me.commandUP.TabStop = False
+        Me.commandUP.Text = "↑" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(Prev)"
+        Me.commandUP.UseVisualStyleBackColor = True
+        '
+        'commandLEFT
+        '
+        Me.commandLEFT.Location = New System.Drawing.Point(3, 243)
+        Me.commandLEFT.Name = "commandLEFT"
+        Me.commandLEFT.Size = New System.Drawing.Size(50, 50)
+        Me.commandLEFT.TabIndex = 86
+        Me.commandLEFT.TabStop = False
+        Me.commandLEFT.Text = "←" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(Rot)"
+        Me.commandLEFT.UseVisualStyleBackColor = True
+        '
+        'commandRIGHT
+        '
+        Me.commandRIGHT.Location = New System.Drawing.Point(53, 242)
+        Me.commandRIGHT.Name = "commandRIGHT"
+        Me.commandRIGHT.Size = New System.Drawing.Size(50, 50)
+        Me.commandRIGHT.TabIndex = 85
+        Me.commandRIGHT.TabStop = False
+        Me.commandRIGHT.Text = "→" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(Rot)"
+        Me.commandRIGHT.UseVisualStyleBackColor = True
+        '
+        'commandENTER
+        '
+        Me.commandENTER.Location = New System.Drawing.Point(3, 293)
+        Me.commandENTER.Name = "commandENTER"
+        Me.commandENTER.Size = New System.Drawing.Size(50, 50)
+        Me.commandENTER.TabIndex = 84
+        Me.commandENTER.TabStop = False
+        Me.commandENTER.Text = "Enter"
+        Me.commandENTER.UseVisualStyleBackColor = True
+        '
+        'pentoMIMO_symbol
+        '
+        Me.pentoMIMO_symbol.Location = New System.Drawing.Point(15, 1)
+        Me.pentoMIMO_symbol.Name = "pentoMIMO_symbol"
+        Me.pentoMIMO_symbol.Size = New System.Drawing.Size(75, 75)
+        Me.pentoMIMO_symbol.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.pentoMIMO_symbol.TabIndex = 83
+        Me.pentoMIMO_symbol.TabStop = False
+        '
+        'ButtonEXIT
+        '
+        Me.ButtonEXIT.Location = New System.Drawing.Point(3, 137)
+        Me.ButtonEXIT.Name = "ButtonEXIT"
+        Me.ButtonEXIT.Size = New System.Drawing.Size(100, 50)
+        Me.ButtonEXIT.TabIndex = 82
+        Me.ButtonEXIT.TabStop = False
+        Me.ButtonEXIT.Text = "Exit"
+        Me.ButtonEXIT.UseVisualStyleBackColor = True
+        '
+        'ButtonNEW
+        '
+        Me.ButtonNEW.Location = New System.Drawing.Point(3, 87)
+        Me.ButtonNEW.Name = "ButtonNEW"
+        Me.ButtonNEW.Size = New System.Drawing.Size(100, 50)
+        Me.ButtonNEW.TabIndex = 81
+        Me.ButtonNEW.TabStop = False
+        Me.ButtonNEW.Text = "Start/New"
+        Me.ButtonNEW.UseVisualStyleBackColor = True
+        '
+        'pentoMIMO54
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(562, 512)
+        Me.Controls.Add(Me.commandFull2)
+        Me.Controls.Add(Me.commandFULL)
+        Me.Controls.Add(Me.inLibrary)
+        Me.Controls.Add(Me.Canvas)
+        Me.Controls.Add(Me.commandDELETE)
+        Me.Controls.Add(Me.commandDOWN)
+        Me.Controls.Add(Me.commandUP)
+        Me.Controls.Add(Me.commandLEFT)
+        Me.Controls.Add(Me.commandRIGHT)
+        Me.Controls.Add(Me.commandENTER)
+        Me.Controls.Add(Me.pentoMIMO_symbol)
+        Me.Controls.Add(Me.ButtonEXIT)
+        Me.Controls.Add(Me.ButtonNEW)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "pentoMIMO54"
+        Me.Text = "pentoMIMO54"
+        CType(Me.commandFull2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.commandFULL, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.inLibrary, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Canvas, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.pentoMIMO_symbol, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents commandFull2 As System.Windows.Forms.PictureBox
+    Friend WithEvents commandFULL As System.Windows.Forms.PictureBox
+    Friend WithEvents inLibrary As System.Windows.Forms.PictureBox
+    Friend WithEvents Canvas As System.Windows.Forms.PictureBox
+    Friend WithEvents commandDELETE As System.Windows.Forms.Button
+    Friend WithEvents commandDOWN As System.Windows.Forms.Button
+    Friend WithEvents commandUP As System.Windows.Forms.Button
+    Friend WithEvents commandLEFT As System.Windows.Forms.Button
+    Friend WithEvents commandRIGHT As System.Windows.Forms.Button
+    Friend WithEvents commandENTER As System.Windows.Forms.Button
+    Friend WithEvents pentoMIMO_symbol As System.Windows.Forms.PictureBox
+    Friend WithEvents ButtonEXIT As System.Windows.Forms.Button
+    Friend WithEvents ButtonNEW As System.Windows.Forms.Button
+
+End Class
