@@ -204,7 +204,7 @@ Partial Public Class gameView
                     pTitle = "pentoMIMO" & CDate(sTab(1)).Ticks & "S" & ".jpg"
 
                     pentoMILO.Canvas.Visible = False
-                    getOne(gameTitleTable(printNow).game_no)
+                    getOne(printNow)
                     pentoMILO.Canvas.Visible = True
 
                     ' GetAttributes throws if no file of this name exists.

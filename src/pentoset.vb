@@ -14,6 +14,26 @@ Public Class pentoset
     Public pentElmNo As Integer
     Public pentoRect As Rectangle
 
+    ''' <summary>
+    ''' An empty set whose elm copySet can fill.
+    ''' </summary>
+    Public Sub New()
+        elm = New pentoelm
+    End Sub
+
+    ''' <summary>
+    ''' A library entry: its slice of the element table starts at elmTop and holds elmNo
+    ''' orientations, and its slot in the library strip is 30 pixels wide from libX.
+    ''' </summary>
+    Public Sub New(ByVal _ix As Integer, ByVal _id As String, ByVal _type As setTYPE, ByVal _elmTop As Integer, ByVal _elmNo As Integer, ByVal _libX As Integer)
+        IX = _ix
+        ID = _id
+        type = _type
+        pentElmTop = _elmTop
+        pentElmNo = _elmNo
+        elm = New pentoelm
+        pentoRect = New Rectangle(_libX, 0, 30, 50)
+    End Sub
 
     ''' <summary>
     ''' Copies field by field into this instance. Me.elm must already exist, because its contents

@@ -29,6 +29,34 @@ Public Class pentostage
     Public stageRect As Rectangle
     Public canvasRect As Rectangle
 
+    ''' <summary>
+    ''' col and row count cells of 100 pixels; map lists the hole cells, comma-separated.
+    ''' </summary>
+    Public Sub New(_title As String, _col As String, _row As String, _map As String, _icon As Icon, _backimage As Bitmap)
+        stageTitle = _title
+        COLNO = CInt(_col)
+        ROWNO = CInt(_row)
+        WIDTH = COLNO * 100
+        HEIGHT = ROWNO * 100
+        ICON = _icon
+        originalImage = _backimage
+        stageImage = New Bitmap(_backimage)
+        ReDim stageMap(COLNO - 1, ROWNO - 1)
+        negCellStr = Split(_map, ",")
+        negNo = negCellStr.Length
+
+        originalLibrary = My.Resources.pentoMIMO_library
+        stageLibrary = My.Resources.pentoMIMO_library
+        originalOutLibrary = My.Resources.pentoMIMO_outline
+        imagePento = My.Resources.pentoStage
+        imageTemp = My.Resources.pentoTemp
+        stageRect = New Rectangle(0, 0, WIDTH, HEIGHT)
+        canvasRect = stageRect
+        wImage = New Bitmap(WIDTH, HEIGHT)
+
+        initStage()
+    End Sub
+
 
     Public Sub initStage()
 

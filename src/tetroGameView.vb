@@ -57,6 +57,7 @@ Partial Public Class tetroGameView
         Dim i As Integer
 
         Dim index As Integer = 0
+        Dim tn As Integer = 0
         ' One saved game per CRLF line. Lines shorter than 10 characters count as blank and are
         ' skipped, including the empty piece after a final CRLF.
         stbuf = Split(inStr, vbCrLf)
@@ -79,12 +80,13 @@ Partial Public Class tetroGameView
         ReDim gameDataTable(index - 1)
         For i = 0 To datacount - 1
             If stbuf(i).Length >= 10 Then
-                gameDataTable(i) = stbuf(i)
+                gameDataTable(tn) = stbuf(i)
                 strBuf = Split(stbuf(i), ",")
                 ' Fields 0, 1, 2, 4 and 5 are passed on and field 3 is not read, so each kept line
                 ' needs at least six comma-separated fields.
-                gameTitleTable(i) = New gameTitle(i, strBuf(0), strBuf(1), strBuf(2), strBuf(4), strBuf(5))
+                gameTitleTable(tn) = New gameTitle(tn, strBuf(0), strBuf(1), strBuf(2), strBuf(4), strBuf(5))
                 strBuf.Initialize()
+                tn += 1
             End If
         Next
         addToList()
@@ -182,7 +184,7 @@ Partial Public Class tetroGameView
                     ' GetAttributes throws if the file is not there after getOne.
                     flName = "tetroMINI" & CStr(CDate(flSet(1)).Ticks) & "S" & ".jpg"
                     tetroMINIView.Canvas.Visible = False
-                    getOne(gameTitleTable(printNow).game_no)
+                    getOne(printNow)
                     tetroMINIView.Canvas.Visible = True
                     atr = System.IO.File.GetAttributes(flName)
                     System.IO.File.SetAttributes(flName, atr Or System.IO.FileAttributes.Hidden)

@@ -9,6 +9,20 @@ Public Class tetroset
     Public tetroElmTop As Integer        ' base index of element information
     Public tetroElmNo As Integer         ' number of information 
     Public tetroRect As Rectangle        ' rectangle
+    Public Sub New()
+        ' an empty set for copySet to fill
+        elm = New tetroelm
+    End Sub
+    Public Sub New(ix As Integer, id As String, type As setTYPE, elmTop As Integer, elmNo As Integer, libX As Integer)
+        ' a library entry: elements elmTop to elmTop + elmNo - 1, library slot 30 wide from libX
+        Me.IX = ix
+        Me.ID = id
+        Me.type = type
+        tetroElmTop = elmTop
+        tetroElmNo = elmNo
+        elm = New tetroelm
+        tetroRect = New Rectangle(libX, 0, 30, 50)
+    End Sub
     ''' <summary>
     ''' CRN and tetroRect are structures and are copied by value. elm is filled through copyElm, so
     ''' this set's elm must already exist.

@@ -119,6 +119,40 @@ Public Class tetrostage
     Private Const NOTEMP As Integer = -1
 
     ''' <summary>
+    ''' Builds the stage of a board of col by row cells of 100 pixels, with the hole cells that
+    ''' map lists, and clears it through initStage.
+    ''' </summary>
+    Public Sub New(ByVal _title As String, ByVal _col As String, ByVal _row As String,
+                   ByVal _map As String, ByVal _icon As Icon, ByVal _backimage As Bitmap)
+
+        stageTitle = _title
+        COLNO = CInt(_col)
+        ROWNO = CInt(_row)
+        WIDTH = COLNO * 100
+        HEIGHT = ROWNO * 100
+        ICON = _icon
+
+        originalImage = _backimage
+        stageImage = New Bitmap(_backimage)
+        ReDim stageMap(COLNO - 1, ROWNO - 1)
+        negCellStr = Split(_map, ",")
+        negNo = negCellStr.Length
+
+        originalLibrary = My.Resources.polyo234
+        stageLibrary = My.Resources.polyo234
+        originalOutLibrary = My.Resources.polyo234r
+        imagetetro = My.Resources.tetroStage
+        imageTemp = My.Resources.tetroTemp
+
+        stageRect = New Rectangle(0, 0, WIDTH, HEIGHT)
+        canvasRect = stageRect
+        wImage = New Bitmap(WIDTH, HEIGHT)
+
+        initStage()
+
+    End Sub
+
+    ''' <summary>
     ''' stageMap must already be sized COLNO by ROWNO. Every cell is cleared first and then the
     ''' holes are marked again, so a restart removes all plates but keeps the holes.
     ''' </summary>
