@@ -44,7 +44,9 @@ Partial Public Class gameView
         ' The thumbnail fits the 140 by 140 pixels under the date line of a print cell.
         Dim scale As Double = Math.Min(140 / pRect.Width, 140 / pRect.Height)
         Dim thumb As New Bitmap(CInt(pRect.Width * scale), CInt(pRect.Height * scale))
-        Graphics.FromImage(thumb).DrawImage(bmp, New Rectangle(0, 0, thumb.Width, thumb.Height), pRect, GraphicsUnit.Pixel)
+        Using gThumb As Graphics = Graphics.FromImage(thumb)
+            gThumb.DrawImage(bmp, New Rectangle(0, 0, thumb.Width, thumb.Height), pRect, GraphicsUnit.Pixel)
+        End Using
         Dim pTitle As String = "pentoMIMO" & CDate(tLine(1)).Ticks & "S" & ".jpg"
         ' printAllPentoMIMO hides the file, and a hidden file cannot be written over.
         If IO.File.Exists(pTitle) Then IO.File.SetAttributes(pTitle, IO.FileAttributes.Normal)

@@ -222,12 +222,14 @@ Partial Public Class gameView
                     ' Image.FromFile keeps the file locked until the bitmap is disposed.
                     bmp.Dispose()
                 Else
+                    gsp.Dispose()
                     printNow = 0
                     Return (False)
                 End If
             Next kk
             sy += 160
         Next
+        gsp.Dispose()
         ' True means entries remain for another page.
         If printNow < gameTitleTable.Length Then
             Return (True)

@@ -16,20 +16,23 @@ Public Class pentoMILO
         pentoMILO_symbol.Image = My.Resources.pentoMILO_symbol
 
         Pentomilo = New pentoMILOinterface(g, l)
+        Dim dataReady As Boolean = False
         Try
-            ' With no usable file or data, everything except Exit is disabled.
-            If Pentomilo.checkFileAndData = False Then
-                command_Animate.Enabled = False
-                commnad_print.Enabled = False
-                orderByDTAsc.Enabled = False
-                orderByDTDesc.Enabled = False
-                orderByGrAsc.Enabled = False
-                orderByGrDesc.Enabled = False
-                PentoMIMOList.Enabled = False
-            End If
+            dataReady = Pentomilo.checkFileAndData
         Catch ex As Exception
             MsgBox("pentointerface:" + ex.Message)
         End Try
+        ' With no usable file or data, or a file that cannot be read, everything except Exit is
+        ' disabled.
+        If dataReady = False Then
+            command_Animate.Enabled = False
+            commnad_print.Enabled = False
+            orderByDTAsc.Enabled = False
+            orderByDTDesc.Enabled = False
+            orderByGrAsc.Enabled = False
+            orderByGrDesc.Enabled = False
+            PentoMIMOList.Enabled = False
+        End If
     End Sub
     Private Sub command_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles command_exit.Click
         Pentomilo.acceptCommandExit()

@@ -15,6 +15,7 @@ Public Class pentoView
 
         gra = Graphics.FromImage(canvasImage)
         gra.Clear(Color.DarkGray)
+        gra.Dispose()
 
     End Sub
     Public Sub drawPento(_drawSet As pentoset)
@@ -26,6 +27,7 @@ Public Class pentoView
         For elmix = 0 To 4
             gra.DrawImage(imagePento, _drawSet.elm.pentoImgDest(elmix), _drawSet.elm.pentoImgSrc(elmix), GraphicsUnit.Pixel)
         Next
+        gra.Dispose()
 
     End Sub
 
@@ -41,6 +43,7 @@ Public Class pentoView
             ' layout.
             gra.DrawImage(imagePentoB, _drawSet.elm.pentoImgDest(elmix), _drawSet.elm.pentoImgSrc(elmix), GraphicsUnit.Pixel)
         Next
+        gra.Dispose()
 
     End Sub
     Public Function getImage() As Bitmap

@@ -84,6 +84,8 @@ Public Class pentostage
         End If
 
         stGraphics.DrawImage(originalImage, stageRect, stageRect, GraphicsUnit.Pixel)
+        stGraphics.Dispose()
+        libGraphics.Dispose()
         stageLibrary = My.Resources.pentoMIMO_library
 
     End Sub
@@ -92,6 +94,7 @@ Public Class pentostage
         Dim libGraphics As Graphics = Graphics.FromImage(stageLibrary)
         ' originalOutLibrary shows the slot as taken; resetPento redraws it from originalLibrary.
         libGraphics.DrawImage(originalOutLibrary, currsetpento.pentoRect, currsetpento.pentoRect, GraphicsUnit.Pixel)
+        libGraphics.Dispose()
     End Sub
 
 
@@ -157,6 +160,8 @@ Public Class pentostage
         Next
 
         libGraphics.DrawImage(originalOutLibrary, currsetpento.pentoRect, currsetpento.pentoRect, GraphicsUnit.Pixel)
+        stGraphics.Dispose()
+        libGraphics.Dispose()
 
 
     End Sub
@@ -176,6 +181,8 @@ Public Class pentostage
         Next
 
         libGraphics.DrawImage(originalLibrary, setPento.pentoRect, setPento.pentoRect, GraphicsUnit.Pixel)
+        stGraphics.Dispose()
+        libGraphics.Dispose()
 
 
     End Sub
@@ -201,11 +208,12 @@ Public Class pentostage
             cElm.copyElm(currSetPento.elm)
 
             For elmix As Integer = 0 To 4
-                If cElm.pentoCellDest(elmix).X >= 0 And cElm.pentoCellDest(elmix).X <= COLNO And cElm.pentoCellDest(elmix).Y >= 0 And cElm.pentoCellDest(elmix).Y <= ROWNO Then
+                If cElm.pentoCellDest(elmix).X >= 0 And cElm.pentoCellDest(elmix).X < COLNO And cElm.pentoCellDest(elmix).Y >= 0 And cElm.pentoCellDest(elmix).Y < ROWNO Then
                     wGraphics.DrawImage(imageTemp, cElm.pentoImgDest(elmix), cElm.pentoImgSrc(elmix), GraphicsUnit.Pixel)
                 End If
             Next
         End If
+        wGraphics.Dispose()
         ' The stageRect pixels are scaled to canvasRect, which setValues sizes.
         gCanvas.DrawImage(wImage, canvasRect, stageRect, GraphicsUnit.Pixel)
 

@@ -49,7 +49,9 @@ Partial Public Class tetroGameView
         ' The thumbnail fits the 140 by 140 pixels under the date line of a print cell.
         Dim scale As Double = Math.Min(140 / wRect.Width, 140 / wRect.Height)
         Dim thumb As New Bitmap(CInt(wRect.Width * scale), CInt(wRect.Height * scale))
-        Graphics.FromImage(thumb).DrawImage(bmp, New Rectangle(0, 0, thumb.Width, thumb.Height), wRect, GraphicsUnit.Pixel)
+        Using gThumb As Graphics = Graphics.FromImage(thumb)
+            gThumb.DrawImage(bmp, New Rectangle(0, 0, thumb.Width, thumb.Height), wRect, GraphicsUnit.Pixel)
+        End Using
         Dim flName As String = "tetroMINI" & CStr(CDate(strBuf(1)).Ticks) & "S" & ".jpg"
         ' printAlltetroMINI hides the file, and a hidden file cannot be written over.
         If System.IO.File.Exists(flName) Then

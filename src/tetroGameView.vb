@@ -106,7 +106,7 @@ Partial Public Class tetroGameView
     End Sub
 
     Public Sub drawAnime()
-        Dim cv As New tetroMINIView
+        Dim cv As tetroMINIView = tetroMINIView
         If tetroSelected = False Then Exit Sub
         ' The source holds 100 pixels per cell, and the target keeps the board's proportions
         ' across the canvas width. Example: a 6x6 board on a 300 wide canvas maps 600x600 onto
@@ -134,7 +134,7 @@ Partial Public Class tetroGameView
     ''' </summary>
     Public Function drawAnimeOnetetro() As Boolean
         Dim cont As Boolean = True
-        Dim cv As New tetroMINIView
+        Dim cv As tetroMINIView = tetroMINIView
         If tetroSelected = False Then
             cv.tetroMINITimer1.Enabled = False
             Return False
@@ -196,12 +196,14 @@ Partial Public Class tetroGameView
                     ' Image.FromFile keeps the file locked until the image is disposed.
                     objImg.Dispose()
                 Else
+                    fnt.Dispose()
                     printNow = 0
                     Return False
                 End If
             Next
             k += 160
         Next
+        fnt.Dispose()
 
         If printNow < gameTitleTable.Length Then
             Return True

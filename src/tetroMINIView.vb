@@ -21,21 +21,22 @@ Public Class tetroMINIView
         tetroMINI_symbol.Image = My.Resources.tetroMINI_symbol
         tetroInterFace = New tetroMINIinterface(stG, ctrolB)
         '-- check file and data and return result
+        Dim dataReady As Boolean = False
         Try
-            ' When this returns False, only Exit stays enabled. If it throws, the message is shown
-            ' and every control stays enabled.
-            If tetroInterFace.checkFileAndData() = False Then
-                command_Animate.Enabled = False
-                commnad_print.Enabled = False
-                orderByDTAsc.Enabled = False
-                orderByDTDesc.Enabled = False
-                orderByGrAsc.Enabled = False
-                orderByGrDesc.Enabled = False
-                tetroMINIList.Enabled = False
-            End If
+            dataReady = tetroInterFace.checkFileAndData()
         Catch ex As Exception
             MsgBox("pentointerface:" + ex.Message)
         End Try
+        ' When the check returns False or throws, only Exit stays enabled.
+        If dataReady = False Then
+            command_Animate.Enabled = False
+            commnad_print.Enabled = False
+            orderByDTAsc.Enabled = False
+            orderByDTDesc.Enabled = False
+            orderByGrAsc.Enabled = False
+            orderByGrDesc.Enabled = False
+            tetroMINIList.Enabled = False
+        End If
     End Sub
     Private Sub command_exit_Click(sender As Object, e As EventArgs) Handles command_exit.Click
         tetroInterFace.acceptCommandExit()

@@ -184,6 +184,8 @@ Public Class tetrostage
 
         ' copy the board from original image
         gStage.DrawImage(originalImage, stageRect, stageRect, GraphicsUnit.Pixel)
+        gStage.Dispose()
+        gLibrary.Dispose()
 
         ' load the library image from the resources
         stageLibrary = My.Resources.polyo234
@@ -204,6 +206,7 @@ Public Class tetrostage
                         currsettetro.tetroRect,
                         currsettetro.tetroRect,
                         GraphicsUnit.Pixel)
+        libg.Dispose()
 
     End Sub
 
@@ -316,6 +319,8 @@ Public Class tetrostage
                                 currsettetro.tetroRect,
                                 currsettetro.tetroRect,
                                 GraphicsUnit.Pixel)
+        gStage.Dispose()
+        gLibrary.Dispose()
 
     End Sub
 
@@ -358,6 +363,8 @@ Public Class tetrostage
                             settetro.tetroRect,
                             settetro.tetroRect,
                             GraphicsUnit.Pixel)
+        gStage.Dispose()
+        gLibrary.Dispose()
 
     End Sub
 
@@ -396,9 +403,9 @@ Public Class tetrostage
             tElm.copyElm(currSettetro.elm)
             For i = 0 To 4
                 If tElm.tetroCellDest(i).X >= 0 And
-                    tElm.tetroCellDest(i).X <= COLNO And
+                    tElm.tetroCellDest(i).X < COLNO And
                     tElm.tetroCellDest(i).Y >= 0 And
-                    tElm.tetroCellDest(i).Y <= ROWNO Then
+                    tElm.tetroCellDest(i).Y < ROWNO Then
                     wg.DrawImage(imageTemp,
                                   tElm.tetroImgDest(i),
                                   tElm.tetroImgSrc(i),
@@ -407,6 +414,7 @@ Public Class tetrostage
 
             Next
         End If
+        wg.Dispose()
 
         ' Copies the stageRect part into canvasRect, scaling it when the two sizes differ.
         gCanvas.DrawImage(wImage, canvasRect, stageRect, GraphicsUnit.Pixel)

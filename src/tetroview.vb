@@ -22,6 +22,7 @@ Public Class tetroview
         Dim gCanvas As Graphics = Graphics.FromImage(canvasImage)
 
         gCanvas.Clear(Color.DarkGray)
+        gCanvas.Dispose()
     End Sub
 
     Public Sub drawTetro(ByVal _drawSet As tetroset)
@@ -35,6 +36,7 @@ Public Class tetroview
                               _drawSet.elm.tetroImgSrc(i),
                               GraphicsUnit.Pixel)
         Next
+        gCanvas.Dispose()
     End Sub
 
     ''' <summary>
@@ -50,6 +52,7 @@ Public Class tetroview
                               _drawSet.elm.tetroImgSrc(i),
                               GraphicsUnit.Pixel)
         Next
+        gCanvas.Dispose()
     End Sub
 
     ''' <summary>
