@@ -100,8 +100,8 @@ Public Class pentoMILOinterface
                              "Pentomilo ", _
                              MessageBoxButtons.OKCancel, _
                              MessageBoxIcon.Question)
-        ' 1 is DialogResult.OK; Cancel keeps the viewer open.
-        If go = 1 Then
+        ' Cancel keeps the viewer open.
+        If go = DialogResult.OK Then
             Application.Exit()
         End If
     End Sub

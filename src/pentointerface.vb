@@ -59,8 +59,8 @@ Public Class pentointerface
                                      "Pentomilo ", _
                                      MessageBoxButtons.OKCancel, _
                                      MessageBoxIcon.Question)
-                ' 1 is DialogResult.OK; Cancel leaves the current game as it is.
-                If go = 1 Then
+                ' Cancel leaves the current game as it is.
+                If go = DialogResult.OK Then
                     pentoGame.initGame()
                     pentoGame.startGame()
                     gameStarted = True
@@ -71,7 +71,7 @@ Public Class pentointerface
                                  "Pentomilo ", _
                                  MessageBoxButtons.OKCancel, _
                                  MessageBoxIcon.Question)
-            If go = 1 Then
+            If go = DialogResult.OK Then
                 gameStarted = False
                 Application.Exit()
             End If

@@ -204,7 +204,7 @@ Public Class pentostage
         ' stageImage.
         wGraphics.DrawImage(stageImage, 0, 0)
 
-        If currSetPento.IX <> -1 Then
+        If currSetPento.IX <> NOTEMP Then
             cElm.copyElm(currSetPento.elm)
 
             For elmix As Integer = 0 To 4

@@ -46,7 +46,6 @@ Public Class tetrointerface
     Public Sub acceptCommandEvents(ByVal cmd As String)
         Dim ans As Integer
         ' NEW and EXIT work before a game starts, while every other command is ignored until then.
-        ' A result of 1 is DialogResult.OK.
         If cmd = "NEW" Then
             If gameStarted = False Then
                 tetraGame.initGame()
@@ -54,7 +53,7 @@ Public Class tetrointerface
                 gameStarted = True
             Else
                 ans = MessageBox.Show("New Game(OK) ? or Cancel(Cancel) ? ", "tetromilo ", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
-                If ans = 1 Then
+                If ans = DialogResult.OK Then
                     tetraGame.initGame()
                     tetraGame.startGame()
                     gameStarted = True
@@ -62,7 +61,7 @@ Public Class tetrointerface
             End If
         ElseIf cmd = "EXIT" Then
             ans = MessageBox.Show("Ends (OK) ? or Not (Cancel) ? ", "tetromilo ", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
-            If ans = 1 Then
+            If ans = DialogResult.OK Then
                 gameStarted = False
                 Application.Exit()
             End If
