@@ -20,11 +20,11 @@ Public Class pentoelm
 
         ' b0 to b4 number cells in a five-column box: x is b Mod 5 and y is b / 5 rounded down.
         ' Example: 7 gives (2, 1).
-        pentoCellSrc(0).X = Math.Floor(b0 Mod 5)
-        pentoCellSrc(1).X = Math.Floor(b1 Mod 5)
-        pentoCellSrc(2).X = Math.Floor(b2 Mod 5)
-        pentoCellSrc(3).X = Math.Floor(b3 Mod 5)
-        pentoCellSrc(4).X = Math.Floor(b4 Mod 5)
+        pentoCellSrc(0).X = b0 Mod 5
+        pentoCellSrc(1).X = b1 Mod 5
+        pentoCellSrc(2).X = b2 Mod 5
+        pentoCellSrc(3).X = b3 Mod 5
+        pentoCellSrc(4).X = b4 Mod 5
 
         pentoCellSrc(0).Y = Math.Floor(b0 / 5)
         pentoCellSrc(1).Y = Math.Floor(b1 / 5)

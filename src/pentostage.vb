@@ -77,7 +77,7 @@ Public Class pentostage
                 ' "23" becomes 22, so x 2, y 2. Numbers outside 1..COLNO*ROWNO throw on the map
                 ' index.
                 If negCellStr(six) = "" Then Continue For
-                Dim xx As Integer = CType(Math.Floor(CType(CType(negCellStr(six), Double) - 1, Integer) Mod COLNO), Integer)
+                Dim xx As Integer = CType(CType(negCellStr(six), Double) - 1, Integer) Mod COLNO
                 Dim yy As Integer = Math.Floor(CType(CType(negCellStr(six), Double) - 1, Integer) / COLNO)
                 stageMap(xx, yy) = -1
             Next

@@ -52,7 +52,7 @@ Partial Public Class tetroGameView
         Using gThumb As Graphics = Graphics.FromImage(thumb)
             gThumb.DrawImage(bmp, New Rectangle(0, 0, thumb.Width, thumb.Height), wRect, GraphicsUnit.Pixel)
         End Using
-        Dim flName As String = "tetroMINI" & CStr(CDate(strBuf(1)).Ticks) & "S" & ".jpg"
+        Dim flName As String = "tetroMINI" & CDate(strBuf(1)).Ticks & "S" & ".jpg"
         ' printAlltetroMINI hides the file, and a hidden file cannot be written over.
         If System.IO.File.Exists(flName) Then
             System.IO.File.SetAttributes(flName, System.IO.FileAttributes.Normal)

@@ -96,8 +96,8 @@ Partial Public Class tetroGameView
     Private Sub addToList()
         _gListMILO.Items.Clear()
         ' List numbers follow the current table order, so they change after every sort.
-        For i = 0 To CInt(gameTitleTable.Length) - 1
-            _gListMILO.Items.Add(CStr(i + 1) & " " & gameTitleTable(i).game_title & " " & CStr(gameTitleTable(i).game_startdate))
+        For i = 0 To gameTitleTable.Length - 1
+            _gListMILO.Items.Add((i + 1) & " " & gameTitleTable(i).game_title & " " & gameTitleTable(i).game_startdate)
         Next
         ' Rebuilding the list clears the canvas and drops the selection, so a solution must be
         ' chosen again before it can play.
@@ -182,7 +182,7 @@ Partial Public Class tetroGameView
                     flSet = Split(gameDataTable(gameTitleTable(printNow).game_no), ",")
                     ' The thumbnail name comes from the ticks of the date in field 1.
                     ' GetAttributes throws if the file is not there after getOne.
-                    flName = "tetroMINI" & CStr(CDate(flSet(1)).Ticks) & "S" & ".jpg"
+                    flName = "tetroMINI" & CDate(flSet(1)).Ticks & "S" & ".jpg"
                     tetroMINIView.Canvas.Visible = False
                     getOne(printNow)
                     tetroMINIView.Canvas.Visible = True

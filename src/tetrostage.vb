@@ -175,7 +175,7 @@ Public Class tetrostage
                 If negCellStr(i) <> "" Then
                     ' Cell number n gives col = (n - 1) Mod COLNO and row = (n - 1) / COLNO
                     ' rounded down; with COLNO = 10, cell 23 is col 2, row 2.
-                    col = CInt(Math.Floor(CInt(negCellStr(i) - 1) Mod COLNO))
+                    col = CInt(negCellStr(i) - 1) Mod COLNO
                     row = CInt(Math.Floor(CInt(negCellStr(i) - 1) / COLNO))
                     stageMap(col, row) = -1
                 End If
