@@ -44,10 +44,8 @@ Public Class pentoMILO
         Pentomilo.acceptCommandAnimate()
     End Sub
     Private Sub PentoMIMOList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PentoMIMOList.SelectedIndexChanged
-        Dim ix As Integer
         ' SelectedIndex is -1 when the selection is cleared, and that value is passed on as well.
-        ix = PentoMIMOList.SelectedIndex
-        Pentomilo.viewPento(ix)
+        Pentomilo.viewPento(PentoMIMOList.SelectedIndex)
     End Sub
     ' orden
     Private Sub orderByGrAsc_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles orderByGrAsc.CheckedChanged

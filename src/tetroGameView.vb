@@ -106,12 +106,11 @@ Partial Public Class tetroGameView
     End Sub
 
     Public Sub drawAnime()
-        Dim cv As tetroMINIView = tetroMINIView
         If tetroSelected = False Then Exit Sub
         ' The source holds 100 pixels per cell, and the target keeps the board's proportions
         ' across the canvas width. Example: a 6x6 board on a 300 wide canvas maps 600x600 onto
         ' 300x300.
-        Dim vRect As New Rectangle(0, 0, cv.Canvas.Width, cv.Canvas.Width / wwidth * wheight)
+        Dim vRect As New Rectangle(0, 0, tetroMINIView.Canvas.Width, tetroMINIView.Canvas.Width / wwidth * wheight)
         Dim wRect As New Rectangle(0, 0, 100 * wwidth, 100 * wheight)
         Dim bmp As System.Drawing.Bitmap
         ' Pieces on the stage are first drawn in black as the outline, then animeNow rewinds so
@@ -124,7 +123,7 @@ Partial Public Class tetroGameView
         Next
         bmp = tetroview.getImage()
 
-        _gCanvasMILO.Clear(cv.Canvas.BackColor)
+        _gCanvasMILO.Clear(tetroMINIView.Canvas.BackColor)
         _gCanvasMILO.DrawImage(bmp, vRect, wRect, GraphicsUnit.Pixel)
         animeNow = animeTop
     End Sub
@@ -134,12 +133,11 @@ Partial Public Class tetroGameView
     ''' </summary>
     Public Function drawAnimeOnetetro() As Boolean
         Dim cont As Boolean = True
-        Dim cv As tetroMINIView = tetroMINIView
         If tetroSelected = False Then
-            cv.tetroMINITimer1.Enabled = False
+            tetroMINIView.tetroMINITimer1.Enabled = False
             Return False
         End If
-        Dim vRect As New Rectangle(0, 0, cv.Canvas.Width, cv.Canvas.Width / wwidth * wheight)
+        Dim vRect As New Rectangle(0, 0, tetroMINIView.Canvas.Width, tetroMINIView.Canvas.Width / wwidth * wheight)
         Dim wRect As New Rectangle(0, 0, 100 * wwidth, 100 * wheight)
         Dim bmp As System.Drawing.Bitmap
         tetroview.drawTetro(wset(animeNow))
@@ -147,7 +145,7 @@ Partial Public Class tetroGameView
         _gCanvasMILO.DrawImage(bmp, vRect, wRect, GraphicsUnit.Pixel)
         animeNow += 1
         If animeNow > animeEnd Then
-            cv.tetroMINITimer1.Enabled = False
+            tetroMINIView.tetroMINITimer1.Enabled = False
             cont = False
         End If
         Return cont

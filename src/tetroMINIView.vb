@@ -52,8 +52,7 @@ Public Class tetroMINIView
 
     Private Sub TetroMINIList_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tetroMINIList.SelectedIndexChanged
         ' SelectedIndex is -1 when nothing is selected, and that value is passed on unchanged.
-        Dim selindex As Integer = tetroMINIList.SelectedIndex
-        tetroInterFace.viewPento(selindex)
+        tetroInterFace.viewPento(tetroMINIList.SelectedIndex)
     End Sub
 
     Private Sub orderByGrAsc_CheckedChanged(sender As Object, e As EventArgs) Handles orderByGrAsc.CheckedChanged

@@ -48,10 +48,8 @@ Public Class tetroMINIinterface
 
     ' One slide
     Public Sub animatePentoOne()
-        Dim answer As Boolean
-        answer = tetroGameView.drawAnimeOnetetro
         ' False from drawAnimeOnetetro ends the show by stopping the timer.
-        If answer = False Then
+        If tetroGameView.drawAnimeOnetetro = False Then
             tetroMINIView.tetroMINITimer1.Enabled = False
         End If
 
