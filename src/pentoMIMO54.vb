@@ -10,19 +10,19 @@ Public Class pentoMIMO54
 
         ' These Graphics are made once here and handed to pentointerface; the Canvas one is
         ' replaced later through setValues.
-        Dim Graphicer As Graphics    ' Object for painting Canvas Area
-        Graphicer = Canvas.CreateGraphics()
+        Dim gCanvas As Graphics    ' Object for painting Canvas Area
+        gCanvas = Canvas.CreateGraphics()
 
-        Dim GraphicerHelper As Graphics   'Object for painting inLibrary Area
+        Dim gLibrary As Graphics   'Object for painting inLibrary Area
 
-        GraphicerHelper = inLibrary.CreateGraphics()
+        gLibrary = inLibrary.CreateGraphics()
 
         Me.Text = My.Resources.pentoMIMO_title_for_all
         pentoMIMO_symbol.Image = My.Resources.pentoMIMO54_symbol
 
 
         'Sets pentointerface with the name, title, col, row, map, backimage
-        Pentomimo = New pentointerface(Canvas.Width, Canvas.Height, Graphicer, GraphicerHelper, _
+        Pentomimo = New pentointerface(Canvas.Width, Canvas.Height, gCanvas, gLibrary, _
                                    My.Resources.pentoMIMO54_title, My.Resources.pentoMIMO54_col, My.Resources.pentoMIMO54_row, My.Resources.pentoMIMO54_map, _
                                    My.Resources.pentoMIMO11_icon, My.Resources.PentoMIMO54_backimage, My.Resources.pentoMIMO54_notused)
     End Sub

@@ -13,18 +13,18 @@ Public Class pentosettable
     Private setSNO As Integer = 0
 
     Public Function getPento(xyPoint As Point) As pentoset
-        Dim xix As Integer
+        Dim cellValue As Integer
         Dim tempSet As New PentoMIMO.pentoset
 
         ' getCell returns -1 for a blocked cell, 0 for a free one, and above 0 the table index of
         ' the piece lying there. It does no bounds check, so xyPoint must be inside the board.
-        xix = pentoStage.getCell(xyPoint)
+        cellValue = pentoStage.getCell(xyPoint)
         ' A blocked cell returns IX -1, which drawCanvasImage treats as no current piece.
-        If xix = -1 Then
+        If cellValue = -1 Then
             tempSet.IX = -1
             Return tempSet
         End If
-        If xix = 0 Then     'the pento is in the library
+        If cellValue = 0 Then     'the pento is in the library
             tempSet.IX = setTableIX
             tempSet.CRN.X = xyPoint.X
             tempSet.CRN.Y = xyPoint.Y
@@ -33,23 +33,23 @@ Public Class pentosettable
             Return selectPento(tempSet, 1)
         Else        'the pento is at the stage
             ' Clicking a placed piece takes it off the board and returns it as the current piece.
-            Return resetPento(xix)
+            Return resetPento(cellValue)
         End If
     End Function
 
     Public Function selectPentoFromLib(oldSet As pentoset, libix As Integer) As pentoset
 
-        Dim SEx As New pentoset
-        SEx.copySet(oldSet)
+        Dim retSet As New pentoset
+        retSet.copySet(oldSet)
 
         ' A piece already on the board is left alone, and an unchanged copy of oldSet comes back.
         If SetTable(libix).type = setTYPE.inLIB Then
             SetTable(libix).CRN.X = oldSet.CRN.X
             SetTable(libix).CRN.Y = oldSet.CRN.Y
             SetTable(libix).elm.updateDest(SetTable(libix).CRN)
-            SEx.copySet(SetTable(libix))
+            retSet.copySet(SetTable(libix))
         End If
-        Return SEx
+        Return retSet
     End Function
 
 

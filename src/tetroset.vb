@@ -103,44 +103,44 @@ Public Class tetrosettable
         Return retSet
     End Function
     Public Function selecttetro(oldSet As tetroset, stepV As Integer) As tetroset
-        Dim retSet As Integer = oldSet.IX
+        Dim nextix As Integer = oldSet.IX
         ' The index is stepped before it is tested, so oldSet's own entry is checked last, after a
         ' full cycle. Example: IX 0 with stepV -1 wraps to 10. At least one entry must be inLIB or
         ' this loop never ends.
         Do
             'next element index = current + stepvalue: 1/-1
-            retSet = retSet + stepV
+            nextix = nextix + stepV
             'if index < 0 then last index of table
-            If retSet < 0 Then retSet = SetTable.Length - 1
-            If retSet >= SetTable.Length Then retSet = 0
-        Loop Until SetTable(retSet).type = setTYPE.inLIB
+            If nextix < 0 Then nextix = SetTable.Length - 1
+            If nextix >= SetTable.Length Then nextix = 0
+        Loop Until SetTable(nextix).type = setTYPE.inLIB
         ' next set is selected 
-        SetTable(retSet).CRN.X = oldSet.CRN.X
-        SetTable(retSet).CRN.Y = oldSet.CRN.Y
-        SetTable(retSet).elm.updateDest(SetTable(retSet).CRN)
+        SetTable(nextix).CRN.X = oldSet.CRN.X
+        SetTable(nextix).CRN.Y = oldSet.CRN.Y
+        SetTable(nextix).elm.updateDest(SetTable(nextix).CRN)
         ' Remembered so the next empty-cell pick in gettetro continues from here.
-        setTableIX = retSet
-        Return SetTable(retSet)
+        setTableIX = nextix
+        Return SetTable(nextix)
     End Function
     Public Function changetetro(oldSet As tetroset, stepV As Integer) As tetroset
         Dim ix As Integer = oldSet.IX
-        Dim tetroElm As Integer = SetTable(ix).elm.tetroIX
-        tetroElm = tetroElm + stepV
+        Dim nextElmIX As Integer = SetTable(ix).elm.tetroIX
+        nextElmIX = nextElmIX + stepV
         ' =============
         'change the information of element : next structure
         '           current + stepv: 1 or -1  next information 
         '           if index < top; index = last index of the set
         '           if index > last; index = top
-        If tetroElm < oldSet.tetroElmTop Then
+        If nextElmIX < oldSet.tetroElmTop Then
             ' Rotations of a set occupy tetroElmTop to tetroElmTop + tetroElmNo - 1. For top 67
             ' and count 4 that is 67 to 70: stepping +1 from 70 gives 67, and stepping -1 from 67
             ' gives 70.
-            tetroElm = oldSet.tetroElmTop + oldSet.tetroElmNo - 1
+            nextElmIX = oldSet.tetroElmTop + oldSet.tetroElmNo - 1
         End If
-        If tetroElm >= oldSet.tetroElmTop + oldSet.tetroElmNo Then
-            tetroElm = oldSet.tetroElmTop
+        If nextElmIX >= oldSet.tetroElmTop + oldSet.tetroElmNo Then
+            nextElmIX = oldSet.tetroElmTop
         End If
-        SetTable(ix).elm.copyElm(tetroElmTable.ElmTable(tetroElm))
+        SetTable(ix).elm.copyElm(tetroElmTable.ElmTable(nextElmIX))
         ' Point is a structure, so the table entry gets its own copy of the corner.
         SetTable(ix).CRN = oldSet.CRN
         SetTable(ix).elm.updateDest(SetTable(ix).CRN)
