@@ -1,5 +1,5 @@
 ''' <summary>
-''' The boards played in their windows, and the rules of pentogame (games issue).
+''' The boards played in their windows, and the rules of pentogame.
 ''' </summary>
 Public Class GameTests
     Inherits InWorkFolder

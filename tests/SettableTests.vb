@@ -1,5 +1,5 @@
 ''' <summary>
-''' The pieces, boards and sets as the settables join them (piece, board and set classes issue).
+''' The pieces, boards and sets as the settables join them.
 ''' </summary>
 Public Class SettableTests
 

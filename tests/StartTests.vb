@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports Microsoft.VisualBasic.ApplicationServices
 
 ''' <summary>
-''' The start and the launcher (build issue).
+''' The start and the launcher.
 ''' </summary>
 Public Class StartTests
     Inherits InWorkFolder

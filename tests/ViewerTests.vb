@@ -1,7 +1,7 @@
 Imports System.Drawing.Printing
 
 ''' <summary>
-''' The two viewers of solved boards (viewer issue).
+''' The two viewers of solved boards.
 ''' </summary>
 Public Class ViewerTests
     Inherits InWorkFolder
